@@ -738,7 +738,7 @@ Partial Class LP_LPLabBilling
             End If
             For Each row As DataRow In DtDetail.Rows
 
-                StringBuilder.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertProcList('" & ScriptArg(row("PDC_ALIAS")) & "','" & ScriptArg(row("PDC_DESC")) & "','" & ScriptArg(row("PD_CODE")) & "','" & ScriptArg(row("PDN_RATE")) & "','" & ScriptArg(row("Slno")) & "','" & ScriptArg(row("cpt_code")) & "');"">" & GenFunction.HighlightWord(row("PDC_DESC").ToString(), strword, "") & "</a></li>")
+                StringBuilder.AppendLine("<li><a href='javascript:void(0)' onclick=""javascript:InsertProcList('" & ScriptArg(row("PDC_ALIAS")) & "','" & ScriptArg(row("PDC_DESC")) & "','" & ScriptArg(row("PD_CODE")) & "','" & ScriptArg(row("PDN_RATE")) & "','" & ScriptArg(row("Slno")) & "','" & ScriptArg(row("cpt_code")) & "');"">" & HighlightText(row("PDC_DESC").ToString(), strword) & "</a></li>")
 
             Next
             If DtDetail.Rows.Count > 0 Then
@@ -798,7 +798,7 @@ Partial Class LP_LPLabBilling
         Dim last As Integer = 0
         For Each m As Match In Regex.Matches(text, Regex.Escape(word), RegexOptions.IgnoreCase)
             sb.Append(HttpUtility.HtmlEncode(text.Substring(last, m.Index - last)))
-            sb.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(word)).Append("</span>")
+            sb.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(m.Value)).Append("</span>")
             last = m.Index + m.Length
         Next
         sb.Append(HttpUtility.HtmlEncode(text.Substring(last)))

@@ -7,10 +7,9 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class lp_lplabbilling_aspx
         Inherits Global.LP_LPLabBilling
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
-
-        Private Shared __stringResource As Object
 
         Private Shared __fileDependencies As Object
 
@@ -19,7 +18,6 @@ Namespace ASP
             MyBase.New()
             Me.AppRelativeVirtualPath = "~/LP/LPLabBilling.aspx"
             If Not lp_lplabbilling_aspx.__initialized Then
-                lp_lplabbilling_aspx.__stringResource = Me.ReadStringResource()
                 Dim dependencies(7) As String
                 dependencies(0) = "~/LP/LPLabBilling.aspx"
                 dependencies(1) = "~/LP/LabPortal.master"
@@ -47,15 +45,23 @@ Namespace ASP
         End Sub
 
         Private Sub __RenderContent1(ByVal __w As HtmlTextWriter, ByVal parameterContainer As Control)
-            Me.WriteUTF8ResourceString(__w, 0, 3489, True)
-            __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Me.Request("Module")))
-            Me.WriteUTF8ResourceString(__w, 3489, 16209, True)
-            __w.Write(Me.Session("HoCode"))
-            Me.WriteUTF8ResourceString(__w, 19698, 1240, True)
-            __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Me.Request("ManualRefDr")))
-            __w.Write("' + ""&FeeRecheck="" + '")
-            __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Me.Request("ManualRefDr")))
-            Me.WriteUTF8ResourceString(__w, 20938, 16589, True)
+            __w.Write(vbCrLf & "    <script src=""../Script/jquery-1.10.2.js""></script>" & vbCrLf & vbCrLf &
+                "    <script src=""../Script/PopupNotification.js""></script>" & vbCrLf & vbCrLf &
+                "    <link href=""../css/home.css"" rel=""stylesheet"" />" & vbCrLf &
+                "    <script type=""text/javascript"" src=""../Script/jquery-ui.js""></script>" & vbCrLf &
+                "    <link href=""../css/home.css"" rel=""stylesheet"" />" & vbCrLf &
+                "    <link href=""../css/jquery-ui.css"" rel=""stylesheet"" type=""text/css"" />" & vbCrLf &
+                "    <script type=""text/javascript"" src=""../Script/LPLabBilling.js""></script>" & vbCrLf & vbCrLf & vbCrLf &
+                "    <style>" & vbCrLf &
+                "        .topLabelDateDoc #DivTopLabel {" & vbCrLf &
+                "            top: 10px !important;" & vbCrLf &
+                "        }" & vbCrLf & vbCrLf &
+                "        .topLabelDateDoc .BillItemDesc {" & vbCrLf &
+                "            width: 100% !important;" & vbCrLf &
+                "        }" & vbCrLf &
+                "    </style>" & vbCrLf & vbCrLf &
+                "    <script type=""text/javascript"">" & vbCrLf & vbCrLf &
+                "    </script>" & vbCrLf & vbCrLf)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -346,22 +352,57 @@ Namespace ASP
             CType(__ctrl, IAttributeAccessor).SetAttribute("class", "LGBorder LGShadow Popup")
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "display: none;")
             Dim __parser As IParserAccessor = __ctrl
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(37527, 608, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            <div>" & vbCrLf & vbCrLf &
+                "                            </div>" & vbCrLf &
+                "                            <table>" & vbCrLf &
+                "                                <tr>" & vbCrLf &
+                "                                    <td>Doctor Name" & vbCrLf &
+                "                                    </td>" & vbCrLf &
+                "                                    <td>" & vbCrLf &
+                "                                        "))
             Dim __ctrl1 As HtmlInputText = Me.__BuildControltxtNewDoctorName()
             __parser.AddParsedSubObject(__ctrl1)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(38135, 301, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf &
+                "                                </tr>" & vbCrLf &
+                "                                <tr>" & vbCrLf &
+                "                                    <td>Short Name" & vbCrLf &
+                "                                    </td>" & vbCrLf &
+                "                                    <td>" & vbCrLf &
+                "                                        "))
             Dim __ctrl2 As HtmlInputText = Me.__BuildControltxtShortName()
             __parser.AddParsedSubObject(__ctrl2)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(38436, 305, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf &
+                "                                </tr>" & vbCrLf &
+                "                                <tr>" & vbCrLf &
+                "                                    <td>Qualification" & vbCrLf &
+                "                                    </td>" & vbCrLf &
+                "                                    <td>" & vbCrLf &
+                "                                        "))
             Dim __ctrl3 As HtmlInputText = Me.__BuildControltxtDocQualification()
             __parser.AddParsedSubObject(__ctrl3)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(38741, 297, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf &
+                "                                </tr>" & vbCrLf &
+                "                                <tr>" & vbCrLf &
+                "                                    <td>Mobile" & vbCrLf &
+                "                                    </td>" & vbCrLf &
+                "                                    <td>" & vbCrLf &
+                "                                        "))
             Dim __ctrl4 As HtmlInputText = Me.__BuildControltxtDocMob()
             __parser.AddParsedSubObject(__ctrl4)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(39038, 296, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf &
+                "                                </tr>" & vbCrLf &
+                "                                <tr>" & vbCrLf &
+                "                                    <td>Email ID" & vbCrLf &
+                "                                    </td>" & vbCrLf &
+                "                                    <td>" & vbCrLf &
+                "                                        "))
             Dim __ctrl5 As HtmlInputText = Me.__BuildControltxtDocEmail()
             __parser.AddParsedSubObject(__ctrl5)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(39334, 258, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf &
+                "                                </tr>" & vbCrLf &
+                "                            </table>" & vbCrLf &
+                "                            <div class=""rw1"">" & vbCrLf &
+                "                                "))
             Dim __ctrl6 As HtmlInputButton = Me.__BuildControlbtnAddDoctor()
             __parser.AddParsedSubObject(__ctrl6)
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            </div>" & vbCrLf & vbCrLf & "                        "))
@@ -975,7 +1016,28 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control38(ByVal __ctrl As Control)
             Dim __parser As IParserAccessor = __ctrl
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(39592, 1303, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    <table id=""tblProcedReq"" style=""border: none; width: 100%;"">" & vbCrLf & vbCrLf &
+                "                                        " & vbCrLf &
+                "                                        <div onclick=""SortRows(this)"" class=""sorticon""></div>" & vbCrLf & vbCrLf &
+                "                                        <thead>" & vbCrLf &
+                "                                            <tr style=""background-color: #dcf7fb; top: 0px; height: 18px!important; position: sticky;"">" & vbCrLf &
+                "                                                <td style=""text-align: left; width: 2%; height: 18px!important"">SLNO" & vbCrLf &
+                "                                                </td>" & vbCrLf &
+                "                                                <td style=""text-align: left; width: 77%; height: 18px!important"">Item Description" & vbCrLf &
+                "                                                </td>" & vbCrLf & vbCrLf &
+                "                                                <td style=""text-align: left; width: 5%; height: 18px!important; display: none;"">Units" & vbCrLf &
+                "                                                </td>" & vbCrLf & vbCrLf &
+                "                                                <td style=""text-align: left; width: 5%; height: 18px!important; display: none;"">Rate" & vbCrLf &
+                "                                                </td>" & vbCrLf &
+                "                                                <td style=""text-align: left; width: 5%; height: 18px!important;"">Delete" & vbCrLf &
+                "                                        " & vbCrLf &
+                "                                                </td>" & vbCrLf & vbCrLf &
+                "                                                <td style=""text-align: left; width: 5%; height: 18px!important;"">Add" & vbCrLf &
+                "                                        " & vbCrLf &
+                "                                                </td>" & vbCrLf & vbCrLf &
+                "                                            </tr>" & vbCrLf &
+                "                                        </thead>" & vbCrLf & vbCrLf &
+                "                                "))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -1414,7 +1476,7 @@ Namespace ASP
             __ctrl.MaxLength = 14
             CType(__ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return decimalnumbersOnly(this, event);")
             CType(__ctrl, IAttributeAccessor).SetAttribute("onfocus", "this.select()")
-            CType(__ctrl, IAttributeAccessor).SetAttribute("style", "width: 80%; text-align: right; background-color: white!important; border: none; border: 1px solid #898A8B; border-radius: 3px; font-size: 12px!important; padding: 3px!important; font-family: Arial, Helvetica, sans-serif!important;")
+            CType(__ctrl, IAttributeAccessor).SetAttribute("style", "width: 80%; text-align: right; background-color: white!important; border: 1px solid #898A8B; border-radius: 3px; font-size: 12px!important; padding: 3px!important; font-family: Arial, Helvetica, sans-serif!important;")
             CType(__ctrl, IAttributeAccessor).SetAttribute("autocomplete", "off")
             Return __ctrl
         End Function
@@ -1719,7 +1781,7 @@ Namespace ASP
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "                        " & vbCrLf & "                        "))
             Dim __ctrl17 As HtmlGenericControl = Me.__BuildControlAddDoctorDiv()
             __parser.AddParsedSubObject(__ctrl17)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(40895, 380, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "                        "))
             Dim __ctrl18 As HtmlTable = Me.__BuildControltblCustumData()
             __parser.AddParsedSubObject(__ctrl18)
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    </div>" & vbCrLf & vbCrLf & vbCrLf &
@@ -1728,10 +1790,12 @@ Namespace ASP
                 "                        "))
             Dim __ctrl19 As HtmlTable = Me.__BuildControltblpatientdata()
             __parser.AddParsedSubObject(__ctrl19)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(41275, 391, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "                        <div id=""divProceduresList"" class=""LGBorder"">" & vbCrLf & vbCrLf &
+                "                            "))
             Dim __ctrl20 As Repeater = Me.__BuildControlRptProcedReq()
             __parser.AddParsedSubObject(__ctrl20)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(41666, 298, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        </div>" & vbCrLf & vbCrLf &
+                "                        "))
             Dim __ctrl21 As HtmlInputHidden = Me.__BuildControlhdnChanged()
             __parser.AddParsedSubObject(__ctrl21)
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "                    "))
@@ -1833,7 +1897,7 @@ Namespace ASP
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "    "))
             Dim __ctrl2 As UpdatePanel = Me.__BuildControlUpdatePanel1()
             __parser.AddParsedSubObject(__ctrl2)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(41964, 413, True))
+            __parser.AddParsedSubObject(New LiteralControl(vbCrLf))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -1851,7 +1915,6 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Protected Overrides Sub FrameworkInitialize()
             MyBase.FrameworkInitialize()
-            Me.SetStringResourcePointer(lp_lplabbilling_aspx.__stringResource, 0)
             Me.__BuildControlTree(Me)
             Me.AddWrappedFileDependencies(lp_lplabbilling_aspx.__fileDependencies)
             Me.Request.ValidateInput()

@@ -10,6 +10,7 @@
     <script type="text/javascript" src="../Script/jquery-ui.js"></script>
     <link href="../css/home.css" rel="stylesheet" />
     <link href="../css/jquery-ui.css" rel="stylesheet" type="text/css" />
+    <script type="text/javascript" src="../Script/LPLabBilling.js"></script>
 
 
     <style>
@@ -296,7 +297,7 @@
                                         <input type="hidden" id="hidUnits" runat="server" />
                                     </td>
                                     <td style="width: 1%; text-align: right;display:none;" id="tdStop">
-                                        <input type="text" id="txtRate" runat="server" value="0.00" class="input_allocate3 Mandatory txtDecimal txttolbl" disabled style="width: 80%; text-align: right; background-color: white!important; border: none; border: 1px solid #898A8B; border-radius: 3px; font-size: 12px!important; padding: 3px!important; font-family: Arial, Helvetica, sans-serif!important;" autocomplete="off" maxlength="14" onkeypress="return decimalnumbersOnly(this, event);" onfocus="this.select()" />
+                                        <input type="text" id="txtRate" runat="server" value="0.00" class="input_allocate3 Mandatory txtDecimal txttolbl" disabled style="width: 80%; text-align: right; background-color: white!important; border: 1px solid #898A8B; border-radius: 3px; font-size: 12px!important; padding: 3px!important; font-family: Arial, Helvetica, sans-serif!important;" autocomplete="off" maxlength="14" onkeypress="return decimalnumbersOnly(this, event);" onfocus="this.select()" />
 
                                         <input type="hidden" id="hidFootOrgRate" runat="server" />
                                         <input type="hidden" id="hidRate" runat="server" />
