@@ -12,4 +12,4 @@ host/serve.sh "$site" 8090 &
 server=$!
 trap 'kill $server; wait $server; rm -rf "$site"' EXIT
 for i in $(seq 60); do curl -sf -o /dev/null http://127.0.0.1:8090/LP/LPLogin.aspx && break; sleep 1; done
-LP_TEST_URL=http://127.0.0.1:8090 LP_TEST_DB="$site/App_Data/LabPortal.db" dotnet test tests/Tests.vbproj
+LP_TEST_URL=http://127.0.0.1:8090 LP_TEST_DB="$site/App_Data/LabPortal.db" dotnet test tests/Tests.vbproj "$@"
