@@ -53,6 +53,7 @@ Partial Class LP_LPLabBilling
             Dim HospBll As New HospitalBLL
             Dim crHosp As New Criteria
 
+            crHosp.Add("MH_Code", "=", Session("HoCode"), " ")
             hdto1 = HospBll.Retrieve(crHosp)(0)
 
             decimalCount = hdto1.HospitalDecimal
@@ -343,10 +344,10 @@ Partial Class LP_LPLabBilling
 
                 Next
                 If String.IsNullOrEmpty(hdnPrslno.Value) Or hdnPrslno.Value = "" Then
-                    lbBll.SaveBillingDetail("", gedtos)
+                    lbBll.SaveBillingDetail("", gedtos, Session("LPRHCode"))
                     RunScript("ShowError('Info','Data Saved');")
                 Else
-                    lbBll.SaveBillingDetail(hdnPrslno.Value, gedtos)
+                    lbBll.SaveBillingDetail(hdnPrslno.Value, gedtos, Session("LPRHCode"))
                     RunScript("ShowError('Info','Data Updated successfully');")
                 End If
 
@@ -457,7 +458,7 @@ Partial Class LP_LPLabBilling
         Try
             Dim lbBll As New LabPortalBLL()
             If Not (String.IsNullOrEmpty(hdnPrslno.Value) Or hdnPrslno.Value = "") Then
-                lbBll.CancelBill(hdnPrslno.Value)
+                lbBll.CancelBill(hdnPrslno.Value, mhCode, Session("LPRHCode"))
                 RunScript("ShowError('Info','Bill Deleted SuccessFully');")
             End If
 
@@ -614,7 +615,9 @@ Partial Class LP_LPLabBilling
             Return True
 
         Catch ex As Exception
-
+            _genfun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genfun.RunScript(Me, "ShowError('Error','Failed to Save .');", False)
+            _genfun.RunScript(Me, "$('#btSave').removeAttr('disabled');", True)
             Return False
         End Try
     End Function
@@ -642,6 +645,7 @@ Partial Class LP_LPLabBilling
                 Exit Sub
             End If
             SaveFlag = SaveReferenceDoctor()
+            RunScript("$('#btnAddDoctor').removeAttr('disabled');")
 
             If SaveFlag Then
                 RunScript("ShowError('Info','Data Saved');")
@@ -707,7 +711,7 @@ Partial Class LP_LPLabBilling
 
     Public Function IsEmail(ByVal email As String) As Boolean
 
-        Static emailRegex As New Regex("^[_a-z0-9-]+(.[a-z0-9-]+)@[a-z0-9-]+(.[a-z0-9-]+)*(.[a-z]{2,4})$")
+        Static emailRegex As New Regex("^[_a-z0-9-]+(\.[a-z0-9-]+)*@[a-z0-9-]+(\.[a-z0-9-]+)*(\.[a-z]{2,4})$", RegexOptions.IgnoreCase)
         Return emailRegex.IsMatch(email)
 
     End Function
@@ -746,7 +750,8 @@ Partial Class LP_LPLabBilling
             End If
             DocStr = StringBuilder.ToString()
         Catch ex As Exception
-            Return 0
+            Call New GenFunction().AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
+            Return ""
         End Try
 
         Return DocStr
@@ -780,7 +785,8 @@ Partial Class LP_LPLabBilling
             End If
             DocStr = StringBuilder.ToString()
         Catch ex As Exception
-            Return 0
+            Call New GenFunction().AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
+            Return ""
         End Try
 
         Return DocStr

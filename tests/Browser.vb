@@ -26,6 +26,15 @@ Public Class Browser
         Open("LPLogin.aspx?HoCode=H01&LPRHCode=RH01&LPDefUserCode=" & defaultUser)
     End Sub
 
+    ' Signs in as another reference hospital in a second tab, as a user of two clinics does, and comes back to this one.
+    Public Sub SignInElsewhere()
+        Dim thisTab As String = Driver.CurrentWindowHandle
+        Driver.SwitchTo().NewWindow(WindowType.Tab)
+        Open("LPLogin.aspx?HoCode=H01&LPRHCode=RH02&LPDefUserCode=U02")
+        Driver.Close()
+        Driver.SwitchTo().Window(thisTab)
+    End Sub
+
     Public Function Find(ByVal idEnd As String) As IWebElement
         Return Driver.FindElement(By.CssSelector("[id$=_" & idEnd & "]"))
     End Function

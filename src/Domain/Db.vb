@@ -36,11 +36,11 @@ Namespace Cylaza.Mediware.CAS.Domain
             End Using
         End Function
 
-        Public Shared Sub Execute(ByVal sql As String, ByVal ParamArray args() As Object)
+        Public Shared Function Execute(ByVal sql As String, ByVal ParamArray args() As Object) As Integer
             Using cn As SqliteConnection = Open()
-                Command(cn, sql, args).ExecuteNonQuery()
+                Return Command(cn, sql, args).ExecuteNonQuery()
             End Using
-        End Sub
+        End Function
 
         Public Shared Function Scalar(ByVal sql As String, ByVal ParamArray args() As Object) As Object
             Using cn As SqliteConnection = Open()

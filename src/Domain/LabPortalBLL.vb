@@ -57,20 +57,24 @@ Namespace Cylaza.Mediware.CAS.Domain
             Return Convert.ToString(Db.Scalar("SELECT VALUE FROM SETTINGS WHERE NAME = 'DefaultDoctor'"))
         End Function
 
-        ' A new bill when prslno is empty, else that bill's header and lines replaced; each line at the procedure's rate at the hospital.
-        Public Sub SaveBillingDetail(ByVal prslno As String, ByVal items As List(Of LabBillingDto))
+        ' A new bill when prslno is empty, else that bill's header and lines replaced, when it is a bill of the hospital and
+        ' of the reference hospital rhCode; each line at the procedure's rate at the hospital.
+        Public Sub SaveBillingDetail(ByVal prslno As String, ByVal items As List(Of LabBillingDto), ByVal rhCode As String)
             Dim head As LabBillingDto = items(0)
             Using cn As SqliteConnection = Db.Open(), tr As SqliteTransaction = cn.BeginTransaction()
                 Dim args() As Object = {"@prslno", prslno, "@ptNo", head.PT_NO, "@mhCode", head.PRC_MHCODE, "@rhCode", head.PRC_RHCODE,
                     "@rfDoCode", head.PRC_RFDOCODE, "@doCode", head.DO_CODE, "@usCode", head.US_CODE, "@module", head.PRC_MODULE,
-                    "@priority", head.PRC_PRIORITY, "@remarks", head.REMARKS, "@billDate", Date.Today.ToString("yyyy-MM-dd")}
+                    "@priority", head.PRC_PRIORITY, "@remarks", head.REMARKS, "@billDate", Date.Today.ToString("yyyy-MM-dd"), "@ownerRhCode", rhCode}
                 If prslno = "" Then
                     Db.Command(cn, "INSERT INTO BILL (PT_NO, MH_CODE, RH_CODE, RFDO_CODE, DO_CODE, US_CODE, MODULE, PRIORITY, REMARKS, BILL_DATE)" &
                         " VALUES (@ptNo, @mhCode, @rhCode, @rfDoCode, @doCode, @usCode, @module, @priority, @remarks, @billDate)", args).ExecuteNonQuery()
                     prslno = Db.Command(cn, "SELECT last_insert_rowid()").ExecuteScalar().ToString()
                 Else
-                    Db.Command(cn, "UPDATE BILL SET PT_NO = @ptNo, MH_CODE = @mhCode, RH_CODE = @rhCode, RFDO_CODE = @rfDoCode, DO_CODE = @doCode," &
-                        " US_CODE = @usCode, MODULE = @module, PRIORITY = @priority, REMARKS = @remarks WHERE PRSLNO = @prslno", args).ExecuteNonQuery()
+                    If Db.Command(cn, "UPDATE BILL SET PT_NO = @ptNo, MH_CODE = @mhCode, RH_CODE = @rhCode, RFDO_CODE = @rfDoCode, DO_CODE = @doCode," &
+                        " US_CODE = @usCode, MODULE = @module, PRIORITY = @priority, REMARKS = @remarks" &
+                        " WHERE PRSLNO = @prslno AND MH_CODE = @mhCode AND RH_CODE = @ownerRhCode", args).ExecuteNonQuery() = 0 Then
+                        Throw New InvalidOperationException("Bill " & prslno & " is not a bill of reference hospital " & rhCode)
+                    End If
                     Db.Command(cn, "DELETE FROM BILL_LINE WHERE PRSLNO = @prslno", "@prslno", prslno).ExecuteNonQuery()
                 End If
                 For Each item As LabBillingDto In items
@@ -91,9 +95,12 @@ Namespace Cylaza.Mediware.CAS.Domain
                 "@prslno", prslno, "@mhCode", mhCode, "@rhCode", rhCode)
         End Function
 
-        ' The bill is deleted: it opens no more.
-        Public Sub CancelBill(ByVal prslno As String)
-            Db.Execute("UPDATE BILL SET DELETED = 1 WHERE PRSLNO = @prslno", "@prslno", prslno)
+        ' The bill of the hospital and the reference hospital is deleted: it opens no more.
+        Public Sub CancelBill(ByVal prslno As String, ByVal mhCode As String, ByVal rhCode As String)
+            If Db.Execute("UPDATE BILL SET DELETED = 1 WHERE PRSLNO = @prslno AND MH_CODE = @mhCode AND RH_CODE = @rhCode",
+                    "@prslno", prslno, "@mhCode", mhCode, "@rhCode", rhCode) = 0 Then
+                Throw New InvalidOperationException("Bill " & prslno & " is not a bill of reference hospital " & rhCode)
+            End If
         End Sub
     End Class
 End Namespace
