@@ -15,7 +15,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job01_OpensWithTodayTheReferenceHospitalAndAnEmptyBill()
+    Public Sub OpensWithTodayTheReferenceHospitalAndAnEmptyBill()
         Assert.Equal(Date.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture), b.Find("lblBillDate").Text)
         Assert.Equal("GREEN VALLEY CLINIC", b.Value("txtRefHospital"))
         Assert.Empty(b.Lines())
@@ -23,7 +23,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job01_WithoutPortalSessionGoesToSignInAndWithoutDefaultUserWarns()
+    Public Sub WithoutPortalSessionGoesToSignInAndWithoutDefaultUserWarns()
         b.Driver.Manage().Cookies.DeleteAllCookies()
         b.Open("LPLabBilling.aspx")
         Assert.EndsWith("/LP/LPLogin.aspx", b.Driver.Url)
@@ -32,7 +32,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job02_FindsPatientWithLatestReferringDoctor()
+    Public Sub FindsPatientWithLatestReferringDoctor()
         b.SearchPatient("op1002")
         Assert.Equal("OP1002", b.Value("txtPatientID"))
         Assert.Equal("MRS", b.Value("txtSalutation"))
@@ -51,7 +51,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job02_BlankUnknownAndDeceasedPatients()
+    Public Sub BlankUnknownAndDeceasedPatients()
         b.SearchPatient("")
         Assert.Contains("Enter Patient ID", b.Messages())
         b.SearchPatient("XX999")
@@ -62,7 +62,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job03_LooksUpProcedureByPartOfItsName()
+    Public Sub LooksUpProcedureByPartOfItsName()
         Dim entry As IWebElement = b.Driver.FindElement(b.LookUp("TxtProcedurelist", "gluc", "BLOOD GLUCOSE FASTING"))
         Assert.Equal("GLUC", entry.FindElement(By.TagName("span")).Text)
         entry.Click()
@@ -71,7 +71,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job04_AddsProcedureWithUnits()
+    Public Sub AddsProcedureWithUnits()
         b.AddLine("lipid", "LIPID PROFILE", "2")
         Assert.Equal({"LIPID PROFILE"}, b.Lines())
         Assert.Equal("2.00", b.Value("lblunits_0"))
@@ -79,7 +79,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job04_BlankProcedureZeroUnitsAndRepeatAreRefused()
+    Public Sub BlankProcedureZeroUnitsAndRepeatAreRefused()
         b.Click("imgAdd")
         Assert.Contains("Procedure name cannot be blank", b.Messages())
         b.Pick("TxtProcedurelist", "cbc", "COMPLETE BLOOD COUNT")
@@ -93,7 +93,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job05_RemovesBillLine()
+    Public Sub RemovesBillLine()
         b.AddLine("lipid", "LIPID PROFILE", "1")
         b.AddLine("urine", "URINE ROUTINE", "1")
         b.PostBack(Sub() b.Driver.FindElement(By.CssSelector("[id*=_imgDelete]")).Click())
@@ -101,7 +101,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job06_LooksUpReferringDoctorsOfTheReferenceHospital()
+    Public Sub LooksUpReferringDoctorsOfTheReferenceHospital()
         b.LookUp("txtRefDoctor", "dr", "DR ANITA MENON")
         Assert.DoesNotContain("DR SARAH JOHN", b.Driver.FindElement(By.Id("LookupList")).Text)
         b.Pick("txtRefDoctor", "ravi", "DR RAVI KUMAR")
@@ -110,7 +110,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job07_AddsNewReferringDoctor()
+    Public Sub AddsNewReferringDoctor()
         b.Find("addDoctor").Click()
         b.Find("txtNewDoctorName").SendKeys("DR PRIYA NAIR")
         b.Find("txtShortName").SendKeys("PN")
@@ -123,7 +123,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job07_NewDoctorNeedsNameShortNameAndGoodEmail()
+    Public Sub NewDoctorNeedsNameShortNameAndGoodEmail()
         b.Find("addDoctor").Click()
         b.Click("btnAddDoctor")
         Assert.Contains("Enter Doctor Name", b.Messages())
@@ -140,7 +140,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job08_SavesNewBillAtTheHospitalsRates()
+    Public Sub SavesNewBillAtTheHospitalsRates()
         Dim prslno As String = b.SaveBill("OP1001", "anita", "DR ANITA MENON", "LIPID PROFILE")
         Assert.Contains("Data Saved", b.Messages())
         Assert.Equal("", b.Value("txtPatientID"))
@@ -150,7 +150,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job08_SaveChecksPatientDoctorAndLines()
+    Public Sub SaveChecksPatientDoctorAndLines()
         b.Click("btSave")
         Assert.Contains("Please select a Patient .", b.Messages())
         b.SearchPatient("OP1001")
@@ -169,7 +169,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job09_OpensSavedBill()
+    Public Sub OpensSavedBill()
         Dim prslno As String = b.SaveBill("OP1001", "anita", "DR ANITA MENON", "LIPID PROFILE", "URINE ROUTINE")
         b.Open("LPLabBilling.aspx?prslno=" & prslno)
         Assert.Equal("OP1001", b.Value("txtPatientID"))
@@ -180,7 +180,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job09_ReopenedBillSavesAsUpdate()
+    Public Sub ReopenedBillSavesAsUpdate()
         Dim prslno As String = b.SaveBill("OP1001", "anita", "DR ANITA MENON", "LIPID PROFILE")
         b.Open("LPLabBilling.aspx?prslno=" & prslno)
         b.AddLine("cbc", "COMPLETE BLOOD COUNT", "3")
@@ -197,7 +197,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job10_DeletesBillThatThenOpensNoMore()
+    Public Sub DeletesBillThatThenOpensNoMore()
         Dim prslno As String = b.SaveBill("OP1001", "anita", "DR ANITA MENON", "LIPID PROFILE")
         b.Open("LPLabBilling.aspx?prslno=" & prslno)
         Dim delete As Action = Sub()
@@ -218,7 +218,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job11_ClearsTheForm()
+    Public Sub ClearsTheForm()
         b.SearchPatient("OP1002")
         b.AddLine("tsh", "THYROID STIMULATING HORMONE", "1")
         b.Click("btNew")
@@ -229,7 +229,7 @@ Public Class BillingPageTests
     End Sub
 
     <Fact>
-    Public Sub Job12_SortsBillLinesByDescription()
+    Public Sub SortsBillLinesByDescription()
         b.AddLine("urine", "URINE ROUTINE", "1")
         b.AddLine("cbc", "COMPLETE BLOOD COUNT", "1")
         b.AddLine("lipid", "LIPID PROFILE", "1")
